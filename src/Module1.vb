@@ -325,7 +325,7 @@ Module Module1
         'sample result: C:\Users\USER\AppData\Roaming
 
         'Chemin pour la sauvegarde du fichier de config
-        Dim strPathConfig As String = objDataPath & "\DaltaRa\conf.txt"
+        Dim strPathConfig As String = objDataPath & "\ARCLoginVPN\conf.txt"
 
         ' Without a saved file the form keeps its designer defaults.
         If File.Exists(strPathConfig) = False Then
