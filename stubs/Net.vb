@@ -40,12 +40,12 @@ Module Net
             End If
             ' Any later word is the password, which is not kept.
         Next
+        Dim index As Integer = connections.FindIndex(Function(c) c.StartsWith(device & vbTab))
 
         If delete Then
             If device = "*" Then
                 connections.Clear()
             Else
-                Dim index As Integer = connections.FindIndex(Function(c) c.StartsWith(device & vbTab))
                 If index < 0 Then
                     Console.Error.WriteLine("The network connection could not be found." & vbCrLf & vbCrLf & "More help is available by typing NET HELPMSG 2250.")
                     Return 2
@@ -64,7 +64,7 @@ Module Net
                 Console.Error.WriteLine("System error 53 has occurred." & vbCrLf & vbCrLf & "The network path was not found.")
                 Return 2
             End If
-            If device <> "" AndAlso connections.Any(Function(c) c.StartsWith(device & vbTab)) Then
+            If device <> "" AndAlso index >= 0 Then
                 Console.Error.WriteLine("System error 85 has occurred." & vbCrLf & vbCrLf & "The local device name is already in use.")
                 Return 2
             End If
