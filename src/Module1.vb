@@ -117,6 +117,7 @@ Module Module1
             ErrorsLogs += "Erreur lors de la connexion : " & sr.ReadToEnd()
 
         End If
+        objMap.Dispose()
 
     End Sub
 
@@ -169,6 +170,7 @@ Module Module1
             ErrorsLogs += "Erreur lors de la connexion : " & sr.ReadToEnd()
 
         End If
+        objMap.Dispose()
     End Sub
 
     Public Function WNetAddConnection2b(ByRef lpNetResource As _
@@ -305,6 +307,7 @@ Module Module1
             MsgBox("Erreur lors de la connexion : " & sr.ReadToEnd())
 
         End If
+        objMap.Dispose()
 
 
     End Sub
@@ -397,6 +400,7 @@ Module Module1
 
         ' Wait for the application to exit.
         objMap.WaitForExit()
+        objMap.Dispose()
     End Sub
 
     Public Sub UnMapDrive(DriveLetter As String)
@@ -417,6 +421,7 @@ Module Module1
 
         ' Wait for the application to exit.
         objMap.WaitForExit()
+        objMap.Dispose()
     End Sub
 
     Public Sub InstallCanonPrinterPCL()
@@ -436,6 +441,7 @@ Module Module1
 
         ' Wait for the application to exit.
         objMap.WaitForExit()
+        objMap.Dispose()
     End Sub
 
     Public Sub InstallCanonPrinterPS()
@@ -454,6 +460,7 @@ Module Module1
 
         ' Wait for the application to exit.
         objMap.WaitForExit()
+        objMap.Dispose()
     End Sub
 
 End Module
