@@ -37,10 +37,9 @@ Module Module1
     ByVal lpPassword As String, ByVal lpUserName As String, ByVal dwFlags As UInteger) As UInteger
 
     ''' <summary>
-    ''' This declares WNetCancelConnection2W under a shorter name; the last argument forces the
-    ''' disconnect even with open files.
+    ''' The last argument forces the disconnect even with open files.
     ''' </summary>
-    Public Declare Unicode Function WNetCancelConnection Lib "mpr.dll" Alias "WNetCancelConnection2W" (ByVal lpName As String,
+    Public Declare Unicode Function WNetCancelConnection2 Lib "mpr.dll" Alias "WNetCancelConnection2W" (ByVal lpName As String,
         ByVal dwFlags As UInteger, ByVal fForce As Boolean) As UInteger
 
     'Constants for Win32 API
@@ -233,7 +232,7 @@ Module Module1
     Public Sub Unmap(ByVal cDrive As Char)
         ' CONNECT_UPDATE_PROFILE also removes the letter from the remembered connections, so it
         ' does not come back at next logon.
-        Dim intReturn As UInteger = WNetCancelConnection(cDrive & ":", CONNECT_UPDATE_PROFILE, True)
+        Dim intReturn As UInteger = WNetCancelConnection2(cDrive & ":", CONNECT_UPDATE_PROFILE, True)
 
         If intReturn <> NO_ERROR Then
             ' if you trap individual errors here, you will 
