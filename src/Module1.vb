@@ -339,33 +339,33 @@ Module Module1
 
         ' The array has 16 slots (indexes 0 to 15), so the config file may hold at most 16 lines;
         ' a 17th line raises an IndexOutOfRangeException in the loop below.
-        Dim strMassif(15) As String
+        Dim strLignes(15) As String
 
         Dim i As Integer = 0
 
         ' Peek returns -1 at end of file, so an empty file leaves every slot Nothing.
         Do While (fichier.Peek() <> -1)
-            strMassif(i) = fichier.ReadLine()
+            strLignes(i) = fichier.ReadLine()
             i += 1
         Loop
 
         fichier.Close()
 
 
-        Form1.User.Text = strMassif(0)
-        Form1.ComboBoxDomain.Text = strMassif(1)
-        Form1.CheckBox1.CheckState = strMassif(3)
-        Form1.CheckBox2.CheckState = strMassif(4)
-        Form1.CheckBox3.CheckState = strMassif(5)
-        Form1.CheckBox4.CheckState = strMassif(6)
-        Form1.CheckBox5.CheckState = strMassif(7)
-        Form1.CheckBox6.CheckState = strMassif(8)
-        Form1.CheckBox7.CheckState = strMassif(9)
-        Form1.CheckBox8.CheckState = strMassif(10)
-        Form1.CheckBox9.CheckState = strMassif(11)
-        Form1.CheckBox10.CheckState = strMassif(12)
-        Form1.CheckBox11.CheckState = strMassif(13)
-        Form1.CheckBox12.CheckState = strMassif(14)
+        Form1.User.Text = strLignes(0)
+        Form1.ComboBoxDomain.Text = strLignes(1)
+        Form1.CheckBox1.CheckState = strLignes(3)
+        Form1.CheckBox2.CheckState = strLignes(4)
+        Form1.CheckBox3.CheckState = strLignes(5)
+        Form1.CheckBox4.CheckState = strLignes(6)
+        Form1.CheckBox5.CheckState = strLignes(7)
+        Form1.CheckBox6.CheckState = strLignes(8)
+        Form1.CheckBox7.CheckState = strLignes(9)
+        Form1.CheckBox8.CheckState = strLignes(10)
+        Form1.CheckBox9.CheckState = strLignes(11)
+        Form1.CheckBox10.CheckState = strLignes(12)
+        Form1.CheckBox11.CheckState = strLignes(13)
+        Form1.CheckBox12.CheckState = strLignes(14)
     End Sub
 
     ''' <summary>
