@@ -241,7 +241,7 @@ Friend Class Form1
         objWriter.WriteLine(User.Text)
         objWriter.WriteLine(ComboBoxDomain.Text)
         objWriter.WriteLine(ComboBoxType.Text)
-        ' Check states are written through ToString, so as enum names such as "Checked".
+        ' Check states are written as their numbers, 1 for checked and 0 for unchecked.
         objWriter.WriteLine(CheckBox1.CheckState)
         objWriter.WriteLine(CheckBox2.CheckState)
         objWriter.WriteLine(CheckBox3.CheckState)

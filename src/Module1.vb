@@ -76,7 +76,7 @@ Module Module1
         objMap.StartInfo.RedirectStandardError = True
 
         ' Set the encoding of standard error to that used by the user's
-        ' console. (995 is one of them, find the one that works for you.)
+        ' console. (850 is one of them, find the one that works for you.)
         objMap.StartInfo.StandardErrorEncoding = System.Text.Encoding.GetEncoding(850)
 
         ' Execute the net.exe application.
@@ -268,7 +268,7 @@ Module Module1
         objMap.StartInfo.RedirectStandardError = True
 
         ' Set the encoding of standard error to that used by the user's
-        ' console. (995 is one of them, find the one that works for you.)
+        ' console. (850 is one of them, find the one that works for you.)
         objMap.StartInfo.StandardErrorEncoding = System.Text.Encoding.GetEncoding(850)
 
         ' Execute the net.exe application.
